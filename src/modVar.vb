@@ -1,0 +1,64 @@
+Module modVar
+
+    'Used for different baseline silent demo URLs.
+    Public Const cTrustedActivationURL As String = "http://www.secure-licensing.example"
+    Public Const cMeltetorURL As String = "http://www.vendor.example/products"
+    Public Const cActivationURL As String = "http://www.activation-service.example"
+    Public Const cDiagnosticsURL As String = "http://www.activation-service.example/ECOSYSTEM/tutorial/Diagnostics.htm"
+
+    Public oProductActivation As New clsProductActivation
+
+    Public mApplicationPath As String = Application.StartupPath
+
+    Public oCA As New RenleRex.ControlActivation
+
+    ''' <summary>
+    ''' ProxyPort is passed as the proxy host and PortNumber as its port. An empty ProxyPort clears
+    ''' any proxy left by an earlier call.
+    ''' </summary>
+    Public Sub SetupWebProxy(ByRef parmoCA As RenleRex.ControlActivation)
+        parmoCA.Url = oProductActivation.WebServiceURL
+        If oProductActivation.ProxyPort <> "" Then
+            Dim oWebp As New System.Net.WebProxy(oProductActivation.ProxyPort, oProductActivation.PortNumber)
+            ' Credentials are attached only when a user name is given, and the password may be
+            ' empty.
+            If oProductActivation.ProxyUsername <> "" Then
+                Dim newCredentials As System.Net.NetworkCredential = New System.Net.NetworkCredential(oProductActivation.ProxyUsername, oProductActivation.ProxyPassword, Nothing)
+                oWebp.Credentials = newCredentials
+            End If
+            parmoCA.Proxy = oWebp
+        Else
+            parmoCA.Proxy = Nothing
+        End If
+    End Sub
+
+    Public Function GetProxyServerName() As String
+
+        'This will get the default machine proxy and retrieve the proxy name.
+        Dim objProxy As New System.Net.WebProxy
+
+        ' Any failure, such as no default proxy address, returns "Not Specified" instead of
+        ' raising an exception.
+        Try
+            Return objProxy.GetDefaultProxy.Address.Host.ToString
+        Catch
+            Return "Not Specified"
+        End Try
+
+    End Function
+
+    Public Function GetProxyServerPort() As String
+
+        'This will get the default machine proxy and retrieve the proxy port.
+        Dim objProxy As New System.Net.WebProxy
+
+        ' Can also return "Not Specified", so check before treating the result as a number.
+        Try
+            Return objProxy.GetDefaultProxy.Address.Port.ToString
+        Catch
+            Return "Not Specified"
+        End Try
+
+    End Function
+
+End Module
