@@ -1,0 +1,110 @@
+<Collection("Wizard")>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartOpensTheScreenTheLicenceStatusCallsFor()
+        Using wizard As New Wizard
+            Assert.Equal(0, wizard.Mode)
+            Assert.True(wizard.Form.pnlActivationRequired.Visible)
+            Assert.Equal("5.9.3", LicenseCheck.oProductActivation.Version)
+        End Using
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Activated", "License=123456789012345")
+        Using wizard As New Wizard(False)
+            Assert.Equal(7, wizard.Mode)
+            Assert.True(wizard.Form.pnlDeactivateApplication.Visible)
+        End Using
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Removed")
+        Using wizard As New Wizard(False)
+            Assert.Equal(0, wizard.Mode)
+            Assert.Equal(Wizard.Settings.CA_Status_License_Removed, LicenseCheck.oProductActivation.LicenseSummary)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClockSetBackFailsTheAuditAndCloses()
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Trial", "Expires=" & Date.Today.AddDays(10).ToString("yyyy-MM-dd"), "LastRun=" & Date.Now.AddDays(2).ToString("o"))
+        Using wizard As New Wizard(False)
+            Assert.Equal({Wizard.Settings.CA_CPROT_ERROR_RETURN_CODE_99}, wizard.Messages)
+            Assert.True(wizard.Form.IsDisposed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MissingLicensingLibraryStopsTheStart()
+        Wizard.Clean()
+        LicenseCheck.mApplicationPath = Path.GetTempPath()
+        Dim failure As Exception = Assert.ThrowsAny(Of Exception)(Sub() LicenseCheck.oProductActivation.nReturnVersion())
+        Assert.Equal(Wizard.Settings.CA_FILECHCK_MISSING, failure.Message)
+    End Sub
+
+    <Fact>
+    Public Sub TrialScreenShowsTheDaysLeft()
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Trial", "Expires=" & Date.Today.AddDays(12).ToString("yyyy-MM-dd"))
+        Using wizard As New Wizard(False)
+            Assert.Equal(6, wizard.Mode)
+            Assert.Equal("Trial Left 12 days", wizard.Form.grpTrailPeriod.Text)
+            Assert.Equal("Trial " & Wizard.Settings.Application_Name, wizard.Title)
+            Assert.Equal(12, wizard.Form.uprgbar.Value)
+            Assert.True(wizard.Form.optTrialTry.Visible)
+            Assert.False(wizard.Form.optTrialDeactivate.Visible)
+            wizard.Form.optTrialActivate.Checked = True
+            wizard.Click(wizard.Form.btnContinue)
+            Assert.Equal(1, wizard.Mode)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ExpiredLeaseOffersDeactivationAndAnEmptyBar()
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Lease", "License=123456789012345", "Expires=" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd"))
+        Using wizard As New Wizard(False)
+            Assert.Equal(6, wizard.Mode)
+            Assert.Equal(Wizard.Settings.CA_Lease_Expired, wizard.Form.grpTrailPeriod.Text)
+            Assert.Equal(0, wizard.Form.uprgbar.Value)
+            Assert.False(wizard.Form.optTrialTry.Visible)
+            wizard.Form.optTrialDeactivate.Checked = True
+            wizard.Click(wizard.Form.btnContinue)
+            Assert.Equal(7, wizard.Mode)
+            Assert.True(wizard.Form.btnBack.Visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UsesTrialCountsUses()
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Uses", "Uses=1")
+        Using wizard As New Wizard(False)
+            Assert.Equal(6, wizard.Mode)
+            Assert.Equal("Lease Left 1 use", wizard.Form.grpTrailPeriod.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SavedProxyIsUsedByTheNextStart()
+        Wizard.Clean()
+        LicenseCheck.oProductActivation.SaveProxyFile("proxy.example", 3128, "user", "secret")
+        Using wizard As New Wizard(False)
+            Dim proxy As System.Net.WebProxy = CType(LicenseCheck.oCA.Proxy, System.Net.WebProxy)
+            Assert.Equal(New Uri("http://proxy.example:3128/"), proxy.Address)
+            Assert.Equal("secret", CType(proxy.Credentials, System.Net.NetworkCredential).Password)
+        End Using
+        LicenseCheck.oProductActivation.DeleteProxyFile()
+        Dim server As String = "kept"
+        LicenseCheck.oProductActivation.ReadProxyFile(server, 0, "", "")
+        Assert.Equal("kept", server)
+    End Sub
+
+    <Fact>
+    Public Sub CipherRoundTripsEveryValue()
+        Dim cipher As New LicenseCheck.clsProductActivation
+        For Each text As String In {"", "REGISTERED", "<x>ü</x>"}
+            Assert.Equal(text, cipher.Decrypt(cipher.Encrypt(text)))
+        Next
+        Assert.NotEqual("REGISTERED", cipher.Encrypt("REGISTERED"))
+    End Sub
+
+End Class
