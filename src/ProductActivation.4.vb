@@ -474,8 +474,10 @@ Partial Public Class ProductActivation
 
         ' Remove all error messages
         For Each ctlControl In Me.tblPanel1.Controls
-            ' Old error marks are cleared so that only problems from this attempt are shown.
-            ErrorProvider1.SetError(ctlControl, "")
+            ' Old error marks are cleared so that only problems from this attempt are shown. Only the
+            ' input fields carry marks; on Mono the provider adds its mark windows to this same
+            ' collection, and clearing those too would never end.
+            If TypeOf ctlControl Is TextBox Or TypeOf ctlControl Is ComboBox Or TypeOf ctlControl Is CheckBox Then ErrorProvider1.SetError(ctlControl, "")
         Next
 
         pRegErrFlag = False
