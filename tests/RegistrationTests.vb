@@ -17,6 +17,16 @@ Public Class RegistrationTests
         Return wizard.Form.tblPanel1.Controls.Cast(Of Control).First(Function(c) c.Tag IsNot Nothing AndAlso c.Tag.ToString.Split("|"c)(2) = name)
     End Function
 
+    ''' <summary>Register now, then a full form for a new user.</summary>
+    Private Sub RegisterNewUser(ByVal wizard As Wizard, ByVal username As String, ByVal password As String)
+        wizard.Click(wizard.Form.btnRegisterNow)
+        Field(wizard, "Username").Text = username
+        Field(wizard, "password").Text = password
+        Field(wizard, "confirmpassword").Text = password
+        CType(Field(wizard, "Country"), ComboBox).SelectedIndex = 1
+        wizard.Click(wizard.Form.btnContinue)
+    End Sub
+
     <Fact>
     Public Sub ActivationRequiredScreenOffersTryAndBuy()
         Using wizard As New Wizard
@@ -60,12 +70,7 @@ Public Class RegistrationTests
     Public Sub ExistingUserSignsIn()
         Dim username As String = "user" & Wizard.NewCode()
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
-            wizard.Click(wizard.Form.btnRegisterNow)
-            CType(Field(wizard, "Username"), TextBox).Text = username
-            Field(wizard, "password").Text = "secret"
-            Field(wizard, "confirmpassword").Text = "secret"
-            CType(Field(wizard, "Country"), ComboBox).SelectedIndex = 1
-            wizard.Click(wizard.Form.btnContinue)
+            RegisterNewUser(wizard, username, "secret")
             Assert.Equal(3, wizard.Mode)
         End Using
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
@@ -127,12 +132,7 @@ Public Class RegistrationTests
     Public Sub RegisteredCodeIsActivatedWithoutAsking()
         Dim code As String = Wizard.NewCode()
         Using wizard As Wizard = RegistrationChoice(code)
-            wizard.Click(wizard.Form.btnRegisterNow)
-            Field(wizard, "Username").Text = "user" & code
-            Field(wizard, "password").Text = "pw"
-            Field(wizard, "confirmpassword").Text = "pw"
-            CType(Field(wizard, "Country"), ComboBox).SelectedIndex = 1
-            wizard.Click(wizard.Form.btnContinue)
+            RegisterNewUser(wizard, "user" & code, "pw")
         End Using
         Using wizard As New Wizard
             wizard.Form.optActivate.Checked = True
