@@ -195,7 +195,7 @@ Partial Public Class ProductActivation
 
     End Sub
 
-    Private Sub picVendorLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub picVendorLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picVendorLogo.Click
 
         Try
             Process.Start(My.Settings.Application_Website_URL)

@@ -29,11 +29,11 @@ Public Class Status
     '***************************************************************
     Private Sub Status_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Visible = False
         Me.FormBorderStyle = FormBorderStyle.FixedDialog
         Me.MinimizeBox = False
         Me.MaximizeBox = False
         Me.CenterToScreen()
+        ScreenConfigure()
 
         Dim nRet As Integer
         Dim nCount As Integer
@@ -107,6 +107,7 @@ Public Class Status
 
 
         txtComputerID.Text = sComputerID
+        txtInstallationID.Text = oProductActivation.ReformatString(sInstallationID, 4, "-"c)
         btnClose.Text = My.Settings.Text_Status_Close
 
         ' A port above zero is what marks a proxy as configured, and saved credentials are
@@ -122,11 +123,8 @@ Public Class Status
             End If
         End If
 
-        ' This is the program's only output: the End statement that follows stops the whole
-        ' process, so the form is never shown and btnClose never runs on this path.
+        ' The status line goes to the console; the dialog then shows the IDs and proxy settings.
         Console.WriteLine(sText)
-
-        End
 
     End Sub
 

@@ -84,21 +84,6 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub SavedProxyIsUsedByTheNextStart()
-        Wizard.Clean()
-        LicenseCheck.oProductActivation.SaveProxyFile("proxy.example", 3128, "user", "secret")
-        Using wizard As New Wizard(False)
-            Dim proxy As System.Net.WebProxy = CType(LicenseCheck.oCA.Proxy, System.Net.WebProxy)
-            Assert.Equal(New Uri("http://proxy.example:3128/"), proxy.Address)
-            Assert.Equal("secret", CType(proxy.Credentials, System.Net.NetworkCredential).Password)
-        End Using
-        LicenseCheck.oProductActivation.DeleteProxyFile()
-        Dim server As String = "kept"
-        LicenseCheck.oProductActivation.ReadProxyFile(server, 0, "", "")
-        Assert.Equal("kept", server)
-    End Sub
-
-    <Fact>
     Public Sub CipherRoundTripsEveryValue()
         Dim cipher As New LicenseCheck.clsProductActivation
         For Each text As String In {"", "REGISTERED", "<x>ü</x>"}

@@ -19,6 +19,7 @@ Friend Class Wizard
     Public OnDialog As Action(Of Form)
 
     Private WithEvents mTimer As New Timer With {.Interval = 50}
+    Private ReadOnly mHandled As New List(Of Form)
 
     ''' <summary>The licence store of the licensing library's stand-in, as Key=Value lines.</summary>
     Public Shared Sub WriteStore(ByVal ParamArray lines() As String)
@@ -102,9 +103,14 @@ Friend Class Wizard
             If dialog.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(dialog.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(dialog)))
                 dialog.DialogResult = Answer
-            Else
-                If OnDialog IsNot Nothing Then OnDialog(dialog)
-                If Not dialog.IsDisposed Then dialog.Close()
+            ElseIf Not mHandled.Contains(dialog) Then
+                mHandled.Add(dialog)
+                ' Run after this tick, so that the message boxes the handler opens get ticks too.
+                Dim handle As MethodInvoker = Sub()
+                                                  If OnDialog IsNot Nothing Then OnDialog(dialog)
+                                                  If Not dialog.IsDisposed Then dialog.Close()
+                                              End Sub
+                dialog.BeginInvoke(handle)
             End If
         Next
     End Sub
