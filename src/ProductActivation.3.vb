@@ -521,10 +521,11 @@ CleanupDone:
                     System.Windows.Forms.MessageBox.Show(exFault.Message, My.Settings.CA_Information)
                     Exit Sub
                 End Try
-                ' On failure the mode becomes 3 and the Sub returns before the license write and
-                ' the redraw below. On success it falls through to both.
+                ' On failure the mode becomes 3 and the unsuccessful screen is drawn; the Sub
+                ' returns before the license write. On success it falls through to both.
                 If returnResult <> 0 Then
                     ScreenMode = 3
+                    ScreenSetup()
                     Exit Sub
                 Else
                     ScreenMode = 2

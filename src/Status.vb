@@ -87,11 +87,13 @@ Public Class Status
 
         ' The expiry part appears only while the date is today or later; a past expiry leaves it
         ' out of the line.
+        txtLicenseStatus1.Text = oProductActivation.LicenseSummary
         If oProductActivation.ExpiryDate >= Today Then
-            sText = _
-            sText & My.Settings.Text_Status_Expires & " " & _
-            oProductActivation.ExpiryDate.ToShortDateString() & " "
+            txtLicenseStatus2.Text = My.Settings.Text_Status_Expires & " " & _
+            oProductActivation.ExpiryDate.ToShortDateString()
+            sText = sText & txtLicenseStatus2.Text & " "
         End If
+        txtFilechckVersion.Text = oProductActivation.Version
 
         sComputerID = "" 'Initialise variable ready for the nGetComputerID function
         'Check to see if Computer activation is licensed.

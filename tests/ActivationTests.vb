@@ -73,6 +73,8 @@ Public Class ActivationTests
             wizard.Click(wizard.Form.btnActivate)
             Assert.Equal({Wizard.Settings.Text_Internet_Connection_Not_Present, Wizard.Settings.CA_UnlockCode_Only_Numbers, Wizard.Settings.CA_UnlockCode_Not_Enough_Digits}, wizard.Messages)
             Assert.Equal(3, wizard.Mode)
+            Assert.True(wizard.Form.pnlSuccessfulActivation.Visible)
+            Assert.Equal(Wizard.Settings.Text_Title_UnSuccessfulActivation, wizard.Title)
             Assert.False(File.Exists(Path.Combine(Wizard.Folder, "license.dat")))
         End Using
     End Sub

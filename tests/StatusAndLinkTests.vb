@@ -17,11 +17,14 @@ Public Class StatusAndLinkTests
     <Fact>
     Public Sub StatusDialogSavesTheProxyForTheNextStart()
         Dim computerId As String = "", installationId As String = "", shown As String = ""
-        Using wizard As New Wizard
+        Dim expires As Date = Date.Today.AddDays(10)
+        Wizard.Clean()
+        Wizard.WriteStore("Type=Trial", "Expires=" & expires.ToString("yyyy-MM-dd"))
+        Using wizard As New Wizard(False)
             LicenseCheck.oProductActivation.nGetComputerID(computerId)
             LicenseCheck.oProductActivation.nDisplayInstallationID(installationId)
             Dim line As String = ShowStatus(wizard, Sub(status)
-                                                        shown = status.txtComputerID.Text & " " & status.txtInstallationID.Text
+                                                        shown = status.txtComputerID.Text & " " & status.txtInstallationID.Text & "|" & status.txtLicenseStatus1.Text & "|" & status.txtLicenseStatus2.Text & "|" & status.txtFilechckVersion.Text
                                                         status.chkProxy.Checked = True
                                                         status.txtPortNumber.Text = "abc"
                                                         status.btnClose.PerformClick()
@@ -30,8 +33,9 @@ Public Class StatusAndLinkTests
                                                         status.txtPortNumber.Text = "3128"
                                                         status.btnClose.PerformClick()
                                                     End Sub)
-            Assert.Equal(computerId & " " & LicenseCheck.oProductActivation.ReformatString(installationId, 4, "-"c), shown)
-            Assert.Contains(LicenseCheck.oProductActivation.ReformatString(installationId, 4, "-"c) & " " & Wizard.Settings.CA_Status_No_License, line)
+            Dim expiry As String = Wizard.Settings.Text_Status_Expires & " " & expires.ToShortDateString()
+            Assert.Equal(computerId & " " & LicenseCheck.oProductActivation.ReformatString(installationId, 4, "-"c) & "|" & Wizard.Settings.CA_Status_Evaluation_Mode & "|" & expiry & "|5.9.3", shown)
+            Assert.Contains(LicenseCheck.oProductActivation.ReformatString(installationId, 4, "-"c) & " " & Wizard.Settings.CA_Status_Evaluation_Mode & " " & expiry, line)
             Assert.Equal({Wizard.Settings.CA_Proxy_Server_Invalid, Wizard.Settings.CA_Proxy_Port_Invalid}, wizard.Messages)
             Assert.False(wizard.Form.IsDisposed)
         End Using
