@@ -81,9 +81,7 @@ Public Class ActivationTests
 
     <Fact>
     Public Sub ManualUnlockShowsOnlyUnlockCodeEntry()
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Activated", "License=123456789012345")
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Activated", "License=123456789012345")
             wizard.ClickLink(wizard.Form.lnklblManualUnlock)
             Assert.Equal(8, wizard.Mode)
             Assert.True(wizard.Form.pnlActivateApplication.Visible)

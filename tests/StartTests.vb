@@ -8,15 +8,11 @@ Public Class StartTests
             Assert.True(wizard.Form.pnlActivationRequired.Visible)
             Assert.Equal("5.9.3", LicenseCheck.oProductActivation.Version)
         End Using
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Activated", "License=123456789012345")
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Activated", "License=123456789012345")
             Assert.Equal(7, wizard.Mode)
             Assert.True(wizard.Form.pnlDeactivateApplication.Visible)
         End Using
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Removed")
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Removed")
             Assert.Equal(0, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Status_License_Removed, LicenseCheck.oProductActivation.LicenseSummary)
         End Using
@@ -24,9 +20,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub ClockSetBackFailsTheAuditAndCloses()
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Trial", "Expires=" & Date.Today.AddDays(10).ToString("yyyy-MM-dd"), "LastRun=" & Date.Now.AddDays(2).ToString("o"))
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Trial", "Expires=" & Date.Today.AddDays(10).ToString("yyyy-MM-dd"), "LastRun=" & Date.Now.AddDays(2).ToString("o"))
             Assert.Equal({Wizard.Settings.CA_CPROT_ERROR_RETURN_CODE_99}, wizard.Messages)
             Assert.True(wizard.Form.IsDisposed)
         End Using
@@ -42,9 +36,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub TrialScreenShowsTheDaysLeft()
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Trial", "Expires=" & Date.Today.AddDays(12).ToString("yyyy-MM-dd"))
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Trial", "Expires=" & Date.Today.AddDays(12).ToString("yyyy-MM-dd"))
             Assert.Equal(6, wizard.Mode)
             Assert.Equal("Trial Left 12 days", wizard.Form.grpTrailPeriod.Text)
             Assert.Equal("Trial " & Wizard.Settings.Application_Name, wizard.Title)
@@ -59,9 +51,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub ExpiredLeaseOffersDeactivationAndAnEmptyBar()
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Lease", "License=123456789012345", "Expires=" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd"))
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Lease", "License=123456789012345", "Expires=" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd"))
             Assert.Equal(6, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Lease_Expired, wizard.Form.grpTrailPeriod.Text)
             Assert.Equal(0, wizard.Form.uprgbar.Value)
@@ -75,9 +65,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub UsesTrialCountsUses()
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Uses", "Uses=1")
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Uses", "Uses=1")
             Assert.Equal(6, wizard.Mode)
             Assert.Equal("Lease Left 1 use", wizard.Form.grpTrailPeriod.Text)
         End Using

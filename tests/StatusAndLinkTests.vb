@@ -18,9 +18,7 @@ Public Class StatusAndLinkTests
     Public Sub StatusDialogSavesTheProxyForTheNextStart()
         Dim computerId As String = "", installationId As String = "", shown As String = ""
         Dim expires As Date = Date.Today.AddDays(10)
-        Wizard.Clean()
-        Wizard.WriteStore("Type=Trial", "Expires=" & expires.ToString("yyyy-MM-dd"))
-        Using wizard As New Wizard(False)
+        Using wizard As Wizard = Wizard.WithStore("Type=Trial", "Expires=" & expires.ToString("yyyy-MM-dd"))
             LicenseCheck.oProductActivation.nGetComputerID(computerId)
             LicenseCheck.oProductActivation.nDisplayInstallationID(installationId)
             Dim line As String = ShowStatus(wizard, Sub(status)

@@ -26,6 +26,13 @@ Friend Class Wizard
         File.WriteAllLines(Path.Combine(Folder, "filechck.lic"), lines)
     End Sub
 
+    ''' <summary>The wizard started on a clean program folder whose licence store holds these lines.</summary>
+    Public Shared Function WithStore(ByVal ParamArray lines() As String) As Wizard
+        Clean()
+        WriteStore(lines)
+        Return New Wizard(False)
+    End Function
+
     ''' <summary>A clean program folder: no licence store, license file, proxy file or settings file.</summary>
     Public Shared Sub Clean()
         ' Under the test runner the program's settings come from no config file: point the service
