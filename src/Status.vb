@@ -84,10 +84,10 @@ Public Class Status
 
         sText = sText & oProductActivation.ReformatString(sInstallationID, 4, "-"c) & " "
         sText = sText & oProductActivation.LicenseSummary & " "
+        txtLicenseStatus1.Text = oProductActivation.LicenseSummary
 
         ' The expiry part appears only while the date is today or later; a past expiry leaves it
-        ' out of the line.
-        txtLicenseStatus1.Text = oProductActivation.LicenseSummary
+        ' out of the line and its box.
         If oProductActivation.ExpiryDate >= Today Then
             txtLicenseStatus2.Text = My.Settings.Text_Status_Expires & " " & _
             oProductActivation.ExpiryDate.ToShortDateString()
