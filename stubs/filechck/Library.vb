@@ -135,12 +135,17 @@ Public Class Library
         Return 0
     End Function
 
+    ' A number from the product's configuration, filechck.ini; 0 when it is not set.
+    Private Function Setting(ByVal key As String) As Integer
+        Return CInt(Val(Value(ReadPairs(Path.Combine(mFolder, "filechck.ini")), key)))
+    End Function
+
     Public Function UsesLicenseCertificate() As Integer
-        Return CInt(Val(Value(ReadPairs(Path.Combine(mFolder, "filechck.ini")), "UsesLicenseCertificate")))
+        Return Setting("UsesLicenseCertificate")
     End Function
 
     Public Function GetActivationMethod() As Integer
-        Return CInt(Val(Value(ReadPairs(Path.Combine(mFolder, "filechck.ini")), "ActivationMethod")))
+        Return Setting("ActivationMethod")
     End Function
 
     Public Function DisplayInstallationID(ByRef id As String) As Integer
