@@ -82,9 +82,10 @@ Public Class Status
         strIPAddress = Dns.GetHostByName(strHostName).AddressList(0).ToString()
         sText = sText & My.Computer.Name & " " & strIPAddress & " "
 
-        sText = sText & oProductActivation.ReformatString(sInstallationID, 4, "-"c) & " "
-        sText = sText & oProductActivation.LicenseSummary & " "
+        txtInstallationID.Text = oProductActivation.ReformatString(sInstallationID, 4, "-"c)
+        sText = sText & txtInstallationID.Text & " "
         txtLicenseStatus1.Text = oProductActivation.LicenseSummary
+        sText = sText & txtLicenseStatus1.Text & " "
 
         ' The expiry part appears only while the date is today or later; a past expiry leaves it
         ' out of the line and its box.
@@ -109,7 +110,6 @@ Public Class Status
 
 
         txtComputerID.Text = sComputerID
-        txtInstallationID.Text = oProductActivation.ReformatString(sInstallationID, 4, "-"c)
         btnClose.Text = My.Settings.Text_Status_Close
 
         ' A port above zero is what marks a proxy as configured, and saved credentials are
