@@ -73,15 +73,13 @@ Partial Public Class ProductActivation
 
     Private Sub lnklblManualDeactivation_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblManualDeactivation.LinkClicked
 
-        ' Methods 0 and 2 go to manual deactivation (9). Methods 1 and 3 go to certificate export
-        ' (12). Any other value keeps the current ScreenMode and redraws that screen.
+        ' Methods 0 and 2 go to manual deactivation. Methods 1 and 3 go to certificate export.
+        ' Any other value keeps the current ScreenMode and redraws that screen.
         Select Case workGetActivationMethod
             Case 0, 2
-                ' 9 is Mode.ManualDeactivation.
-                ScreenMode = 9
+                ScreenMode = Mode.ManualDeactivation
             Case 1, 3
-                ' 12 is Mode.ExportCertificate.
-                ScreenMode = 12
+                ScreenMode = Mode.ExportCertificate
         End Select
 
         ScreenSetup()
@@ -150,8 +148,7 @@ Partial Public Class ProductActivation
     End Sub
 
     Private Sub lnklblManualUnlock_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnklblManualUnlock.LinkClicked
-        ' 8 is Mode.ManualActivation.
-        ScreenMode = 8
+        ScreenMode = Mode.ManualActivation
         ScreenSetup()
     End Sub
 

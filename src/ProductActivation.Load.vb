@@ -64,13 +64,13 @@ Partial Public Class ProductActivation
             If My.Settings.Deactivate_Ask = True Then
             End If
 
-            ScreenMode = 7
+            ScreenMode = Mode.DeactivateApplication
             Me.blnLicenseDeactivate = True
             ScreenPurpose = "Activated"
         ElseIf oProductActivation.LicenseStatus = "None" OrElse oProductActivation.LicenseStatus = "Deactivated" OrElse oProductActivation.LicenseStatus = "Indeterminate" Then
             'nothing unlocked => install 
             'Display an initial installation screen the user can use to select the install mode
-            ScreenMode = 0 'set screen mode to installation
+            ScreenMode = Mode.ActivationRequired 'set screen mode to installation
             ScreenPurpose = "Install"
             optActivate.Text = My.Settings.Text_PanelMain_ActivationRequired_Activate & " " & My.Settings.Application_Name
             optTry.Text = My.Settings.Text_PanelMain_ActivationRequired_Try & " " & My.Settings.Application_Name
@@ -80,7 +80,7 @@ Partial Public Class ProductActivation
             'running in evaluation or demo mode, go to the Trial mode
             'otherwise we are dealing with an "Evaluation-Expired", "Lease-Expired"
             'Display a screen with the trial expiry date and facility to deactivate 
-            ScreenMode = 6
+            ScreenMode = Mode.TrialApplication
             ScreenPurpose = "Trial"
             optTrialDeactivate.Enabled = True
             optTrialDeactivate.Visible = True

@@ -11,11 +11,11 @@ Partial Public Class ProductActivation
     Private Sub btnContinue_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnContinue.Click
 
         Select Case ScreenMode
-            Case 0
+            Case Mode.ActivationRequired
 
                 If optActivate.Checked Then
                     ' Activation with Dot Net Registration
-                    ScreenMode = 1 ' Switch to Registration
+                    ScreenMode = Mode.ActivateApplication ' Switch to Registration
                     ScreenSetup()
 
                 ElseIf optTry.Checked Then
@@ -32,7 +32,7 @@ Partial Public Class ProductActivation
 
                     CloseDown()
 
-                    ScreenMode = 5 'Exit Application Screen
+                    ScreenMode = Mode.TryApplication 'Exit Application Screen
                     ScreenSetup()
 
                 ElseIf optBuy.Checked Then
@@ -47,10 +47,10 @@ Partial Public Class ProductActivation
                     ' opened.
                     CloseDown()
                 End If
-            Case 6
+            Case Mode.TrialApplication
                 If optTrialActivate.Checked Then
                     ' Activation with Dot Net Registration
-                    ScreenMode = 1 ' Switch to Registration
+                    ScreenMode = Mode.ActivateApplication ' Switch to Registration
                     ScreenSetup()
 
                 ElseIf optTrialTry.Checked Then
@@ -64,7 +64,7 @@ Partial Public Class ProductActivation
                     End Try
                     CloseDown()
 
-                    ScreenMode = 5 'Exit Application Screen
+                    ScreenMode = Mode.TryApplication 'Exit Application Screen
                     ScreenSetup()
 
                 ElseIf optTrialBuy.Checked Then
@@ -79,7 +79,7 @@ Partial Public Class ProductActivation
                     CloseDown()
                 ElseIf optTrialDeactivate.Checked Then
                     ' deactivate service
-                    ScreenMode = 7 'Deactivate_Service
+                    ScreenMode = Mode.DeactivateApplication 'Deactivate_Service
 
 
                     ScreenSetup()
@@ -93,22 +93,22 @@ Partial Public Class ProductActivation
 
             ' On success the wizard moves to mode 2. If validation failed it stays in mode 4 so
             ' the ErrorProvider marks remain visible. Any other failure goes to mode 3.
-            Case 4
+            Case Mode.RegisterApplication
                 Dim blnError As Boolean
                 If Registration_Process(blnError) Then
-                    ScreenMode = 2 ' Switch to Registration Successful
+                    ScreenMode = Mode.SuccessfulActivation ' Switch to Registration Successful
 
                     tblPanel1.Visible = False
                     ScreenSetup()
 
                 ElseIf Not blnError Then
 
-                    ScreenMode = 3 ' Switch to Registration Side Panel
+                    ScreenMode = Mode.UnsuccessfulActivation ' Switch to Registration Side Panel
                     ScreenSetup()
 
                 End If
 
-            Case 7 'Deactivation Screen
+            Case Mode.DeactivateApplication 'Deactivation Screen
 
                 If optDeactivateNo.Checked Then
 

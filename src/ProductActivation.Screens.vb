@@ -46,7 +46,7 @@ Partial Public Class ProductActivation
         ' import and 12 export. An unlisted mode shows only pnlActivationRequired, with every
         ' button hidden.
         Select Case ScreenMode
-            Case 0
+            Case Mode.ActivationRequired
                 lblScreenTitle.Text = My.Settings.Text_Title_ActivationRequired
                 PanelSelected = pnlActivationRequired
                 btnHelp.Visible = True
@@ -55,7 +55,7 @@ Partial Public Class ProductActivation
                 If Not My.Settings.CA_Show_Buy Then optBuy.Visible = False
                 If Not My.Settings.CA_Show_Try Then optTry.Visible = False
 
-            Case 1
+            Case Mode.ActivateApplication
                 ' The license file is read only on the first visit to mode 1, so a code typed by
                 ' the user survives a return here through Back (for example from mode 10).
                 If Not blnReadLicense Then
@@ -100,7 +100,7 @@ Partial Public Class ProductActivation
                 btnBack.Visible = True
                 btnCancel.Visible = True
 
-            Case 2
+            Case Mode.SuccessfulActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_SuccessfulActivation
                 PanelSelected = pnlSuccessfulActivation
                 tblPanel1.Visible = False
@@ -116,7 +116,7 @@ Partial Public Class ProductActivation
                 PicActSuccess.Visible = True
 
                 'Code when not successfull
-            Case 3
+            Case Mode.UnsuccessfulActivation
                 lblScreenTitle.Text = My.Settings.Text_Title_UnSuccessfulActivation
                 PanelSelected = pnlSuccessfulActivation
                 tblPanel1.Visible = False
@@ -130,7 +130,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = True
                 PicActSuccess.Visible = False
 
-            Case 10
+            Case Mode.CheckRegistration
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
                 PanelSelected = pnlSuccessfulActivation
                 tblPanel1.Visible = False
@@ -144,7 +144,7 @@ Partial Public Class ProductActivation
                 grpAlreadyRegistered.Visible = True
                 grpNotRegistered.Visible = True
 
-            Case 4
+            Case Mode.RegisterApplication
                 lblScreenTitle.Text = My.Settings.Text_Title_RegisterApplication
 
                 PanelSelected = pnlSuccessfulActivation
@@ -172,7 +172,7 @@ Partial Public Class ProductActivation
                 End If
 
 
-            Case 5
+            Case Mode.TryApplication
                 lblScreenTitle.Text = My.Settings.Text_Title_TryApplication + " " + My.Settings.Application_Name
                 PanelSelected = pnlTryApplication
 
@@ -184,7 +184,7 @@ Partial Public Class ProductActivation
                 ' Start Trial appears disabled, and this method never enables it.
                 btnStartTrial.Enabled = False
 
-            Case 6
+            Case Mode.TrialApplication
                 ' The title uses TrialType as it was last set; an empty TrialType leaves only the
                 ' application name.
                 lblScreenTitle.Text = TrialType + " " + My.Settings.Application_Name
@@ -195,7 +195,7 @@ Partial Public Class ProductActivation
                 If Not My.Settings.CA_Show_Buy Then optTrialBuy.Visible = False
                 If Not My.Settings.CA_Show_Try Then optTrialTry.Visible = False
 
-            Case 7
+            Case Mode.DeactivateApplication
                 Dim License As String = ""
 
                 If oProductActivation.ReadLicenseFile(License) Then
@@ -212,7 +212,7 @@ Partial Public Class ProductActivation
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
                 btnCancel.Visible = True
 
-            Case 8
+            Case Mode.ManualActivation
                 Dim License As String
 
                 License = ""
@@ -254,7 +254,7 @@ Partial Public Class ProductActivation
                 btnHelp.Visible = True
                 btnBack.Visible = True
 
-            Case 9
+            Case Mode.ManualDeactivation
                 lblScreenTitle.Text = "Remove " + My.Settings.Application_Name
                 PanelSelected = pnlManualDeactivation
                 btnHelp.Visible = True
@@ -262,7 +262,7 @@ Partial Public Class ProductActivation
                 btnCancel.Text = My.Settings.Text_PanelBottom_Exit
                 btnCancel.Visible = True
 
-            Case 11
+            Case Mode.ImportCertificate
                 lblScreenTitle.Text = My.Settings.Text_Title_ImportCertificate
                 ' The import screen is prefilled from the deactivation screen or the activation
                 ' screen, whichever started it.
@@ -296,7 +296,7 @@ Partial Public Class ProductActivation
                 PicActFailure.Visible = False
                 PicActSuccess.Visible = False
 
-            Case 12
+            Case Mode.ExportCertificate
                 ' The export number is the trimmed number from the deactivation screen.
                 txtExportLN.Text = txtDeactivateLN.Text.Trim
                 lblScreenTitle.Text = My.Settings.Text_Title_ExportCertificate
@@ -506,7 +506,7 @@ CleanupDone:
         ' unlock entry and something was typed, or always in mode 8. With the switch on but the
         ' unlock box empty, the license-code path runs instead. In mode 8 an empty box fails
         ' IsNumeric and shows the digits-only message.
-        If (blnUnlockCode And UnlockCode <> "") Or ScreenMode = 8 Then
+        If (blnUnlockCode And UnlockCode <> "") Or ScreenMode = Mode.ManualActivation Then
             If Not IsNumeric(UnlockCode) Then
                 System.Windows.Forms.MessageBox.Show(My.Settings.CA_UnlockCode_Only_Numbers, My.Settings.CA_Information)
                 Exit Sub
@@ -524,11 +524,11 @@ CleanupDone:
                 ' On failure the mode becomes 3 and the unsuccessful screen is drawn; the Sub
                 ' returns before the license write. On success it falls through to both.
                 If returnResult <> 0 Then
-                    ScreenMode = 3
+                    ScreenMode = Mode.UnsuccessfulActivation
                     ScreenSetup()
                     Exit Sub
                 Else
-                    ScreenMode = 2
+                    ScreenMode = Mode.SuccessfulActivation
                 End If
             End If
         Else
@@ -558,7 +558,7 @@ CleanupDone:
                     Case "ALLOWED"
                         blnreturnvalue = System.Windows.Forms.MessageBox.Show(My.Settings.Text_Registration_option, My.Settings.Application_Name, System.Windows.Forms.MessageBoxButtons.YesNo)
                         If blnreturnvalue = System.Windows.Forms.DialogResult.Yes Then
-                            ScreenMode = 10
+                            ScreenMode = Mode.CheckRegistration
                             ScreenSetup()
                             'Call Registration Screen
                             Exit Sub
@@ -567,7 +567,7 @@ CleanupDone:
                     ' without writing the license file.
                     Case "FORCED"
                         System.Windows.Forms.MessageBox.Show(My.Settings.Text_Registration_Required, My.Settings.Application_Name, System.Windows.Forms.MessageBoxButtons.OK)
-                        ScreenMode = 10
+                        ScreenMode = Mode.CheckRegistration
                         ScreenSetup()
                         Exit Sub
                 End Select
@@ -611,12 +611,12 @@ CleanupDone:
                 ' choice, otherwise to success. In any other mode ScreenMode is left as it was
                 ' before the redraw.
                 Select Case ScreenMode
-                    Case 1
+                    Case Mode.ActivateApplication
                         If My.Settings.Application_Force_Registration = "After" Then
-                            ScreenMode = 10
+                            ScreenMode = Mode.CheckRegistration
                         Else
                             'Screen Mode 1 --> Successful activation
-                            ScreenMode = 2
+                            ScreenMode = Mode.SuccessfulActivation
                         End If
                 End Select
 
@@ -648,46 +648,46 @@ CleanupDone:
         Select Case ScreenMode
             ' A ScreenPurpose other than "Install" or "Trial" leaves the mode unchanged and just
             ' redraws the same screen.
-            Case 1
+            Case Mode.ActivateApplication
                 Select Case ScreenPurpose
                     Case "Install"
-                        ScreenMode = 0
+                        ScreenMode = Mode.ActivationRequired
                     Case "Trial"
-                        ScreenMode = 6
+                        ScreenMode = Mode.TrialApplication
                 End Select
                 ScreenSetup()
 
-            Case 5
+            Case Mode.TryApplication
                 Select Case ScreenPurpose
                     Case "Install"
-                        ScreenMode = 0
+                        ScreenMode = Mode.ActivationRequired
                     Case "Trial"
-                        ScreenMode = 6
+                        ScreenMode = Mode.TrialApplication
                 End Select
                 ScreenSetup()
 
-            Case 8, 9, 12
-                ScreenMode = 7
+            Case Mode.ManualActivation, Mode.ManualDeactivation, Mode.ExportCertificate
+                ScreenMode = Mode.DeactivateApplication
                 ScreenSetup()
 
-            Case 7
-                ScreenMode = 6
+            Case Mode.DeactivateApplication
+                ScreenMode = Mode.TrialApplication
                 ScreenSetup()
-            Case 4
-                ScreenMode = 10
+            Case Mode.RegisterApplication
+                ScreenMode = Mode.CheckRegistration
                 ScreenSetup()
-            Case 10
-                ScreenMode = 1
+            Case Mode.CheckRegistration
+                ScreenMode = Mode.ActivateApplication
                 ScreenSetup()
 
             ' This returns to the screen the import was started from, as set by
             ' blnDeactivateImportLicense.
-            Case 11
+            Case Mode.ImportCertificate
                 'This is second part screen for Import certificate.
                 If blnDeactivateImportLicense Then
-                    ScreenMode = 7
+                    ScreenMode = Mode.DeactivateApplication
                 Else
-                    ScreenMode = 1
+                    ScreenMode = Mode.ActivateApplication
                 End If
                 ScreenSetup()
 
@@ -699,30 +699,30 @@ CleanupDone:
         ' Mode 6 has no case, so Cancel does nothing there. Mode 6 never shows the Cancel button
         ' anyway.
         Select Case ScreenMode
-            Case 0
+            Case Mode.ActivationRequired
                 CloseDown()
-            Case 1
+            Case Mode.ActivateApplication
                 CloseDown()
-            Case 2, 3
-                CloseDown()
-
-            Case 10
+            Case Mode.SuccessfulActivation, Mode.UnsuccessfulActivation
                 CloseDown()
 
-            Case 4
-                CloseDown()
-            Case 5
+            Case Mode.CheckRegistration
                 CloseDown()
 
-            Case 7
+            Case Mode.RegisterApplication
                 CloseDown()
-            Case 8
+            Case Mode.TryApplication
                 CloseDown()
-            Case 9
+
+            Case Mode.DeactivateApplication
                 CloseDown()
-            Case 11
+            Case Mode.ManualActivation
                 CloseDown()
-            Case 12
+            Case Mode.ManualDeactivation
+                CloseDown()
+            Case Mode.ImportCertificate
+                CloseDown()
+            Case Mode.ExportCertificate
                 CloseDown()
 
         End Select

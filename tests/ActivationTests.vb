@@ -16,7 +16,7 @@ Public Class ActivationTests
             wizard.Form.txtLicense.Text = "12345-67890"
             wizard.Click(wizard.Form.btnActivate)
             Assert.Equal({Wizard.Settings.CA_License_Only_Numbers, Wizard.Settings.CA_License_Not_Enough_Digits}, wizard.Messages)
-            Assert.Equal(1, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivateApplication, wizard.Mode)
         End Using
     End Sub
 
@@ -27,7 +27,7 @@ Public Class ActivationTests
             wizard.Form.txtLicense.Text = Wizard.NewCode()
             wizard.Click(wizard.Form.btnActivate)
             Assert.Equal({Wizard.Settings.Text_Registration_option}, wizard.Messages)
-            Assert.Equal(1, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivateApplication, wizard.Mode)
             Assert.False(File.Exists(Path.Combine(Wizard.Folder, "license.dat")))
         End Using
     End Sub
@@ -37,7 +37,7 @@ Public Class ActivationTests
         Using wizard As Wizard = ActivateScreen()
             wizard.Form.txtLicense.Text = Wizard.NewCode()
             wizard.Click(wizard.Form.btnActivate)
-            Assert.Equal(10, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.CheckRegistration, wizard.Mode)
             Assert.True(wizard.Form.grpAlreadyRegistered.Visible)
             Assert.True(wizard.Form.grpNotRegistered.Visible)
         End Using
@@ -72,7 +72,7 @@ Public Class ActivationTests
             wizard.Form.txtUnlockCode.Text = "12345-67890"
             wizard.Click(wizard.Form.btnActivate)
             Assert.Equal({Wizard.Settings.Text_Internet_Connection_Not_Present, Wizard.Settings.CA_UnlockCode_Only_Numbers, Wizard.Settings.CA_UnlockCode_Not_Enough_Digits}, wizard.Messages)
-            Assert.Equal(3, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.UnsuccessfulActivation, wizard.Mode)
             Assert.True(wizard.Form.pnlSuccessfulActivation.Visible)
             Assert.Equal(Wizard.Settings.Text_Title_UnSuccessfulActivation, wizard.Title)
             Assert.False(File.Exists(Path.Combine(Wizard.Folder, "license.dat")))
@@ -83,7 +83,7 @@ Public Class ActivationTests
     Public Sub ManualUnlockShowsOnlyUnlockCodeEntry()
         Using wizard As Wizard = Wizard.WithStore("Type=Activated", "License=123456789012345")
             wizard.ClickLink(wizard.Form.lnklblManualUnlock)
-            Assert.Equal(8, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ManualActivation, wizard.Mode)
             Assert.True(wizard.Form.pnlActivateApplication.Visible)
             Assert.True(wizard.Form.pnlInstallationID.Visible)
             Assert.Matches("^\d{4}-\d{4}-\d{4}-\d{4}$", wizard.Form.txtInstallationID.Text)

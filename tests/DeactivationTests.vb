@@ -43,7 +43,7 @@ Public Class DeactivationTests
             Dim before As String = ""
             LicenseCheck.oProductActivation.nDisplayInstallationID(before)
             wizard.ClickLink(wizard.Form.lnklblManualDeactivation)
-            Assert.Equal(9, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ManualDeactivation, wizard.Mode)
             wizard.Click(wizard.Form.btnRemove)
             Assert.Equal({"Are you sure?", Wizard.Settings.Text_PanelMain_DeActivateApplication_Successful}, wizard.Messages)
             Assert.Matches("^\d{4}-\d{4}-\d{4}$", wizard.Form.txtRemovalCode.Text)
@@ -73,12 +73,12 @@ Public Class DeactivationTests
     Public Sub ImportCertificateIsPrefilledAndRefused()
         Using wizard As Wizard = DeactivateScreen(True)
             wizard.ClickLink(wizard.Form.lnklblImportCertificate2)
-            Assert.Equal(11, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ImportCertificate, wizard.Mode)
             Assert.Equal("12345-67890-12345", wizard.Form.txtImportLN.Text)
             Assert.Matches("^\d{4}-\d{4}-\d{4}-\d{4}$", wizard.Form.txtInstallationID3.Text)
             wizard.Form.txtLicenseCertificate.Text = "  some certificate  "
             wizard.Click(wizard.Form.btnImportCertificate)
-            Assert.Equal(3, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.UnsuccessfulActivation, wizard.Mode)
             Assert.True(wizard.Form.PicActFailure.Visible)
         End Using
     End Sub
@@ -87,7 +87,7 @@ Public Class DeactivationTests
     Public Sub ExportCertificateTakesTheLicenceOff()
         Using wizard As Wizard = DeactivateScreen(True)
             wizard.ClickLink(wizard.Form.lnklblManualDeactivation)
-            Assert.Equal(12, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ExportCertificate, wizard.Mode)
             Assert.Equal("12345-67890-12345", wizard.Form.txtExportLN.Text)
             wizard.Click(wizard.Form.btnExportCertificate)
             Assert.Equal({"Are you sure?", Wizard.Settings.Text_PanelMain_DeActivateApplication_Successful}, wizard.Messages)

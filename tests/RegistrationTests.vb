@@ -8,7 +8,7 @@ Public Class RegistrationTests
         wizard.Click(wizard.Form.btnContinue)
         wizard.Form.txtLicense.Text = code
         wizard.Click(wizard.Form.btnActivate)
-        Assert.Equal(10, wizard.Mode)
+        Assert.Equal(ProductActivation.Mode.CheckRegistration, wizard.Mode)
         wizard.Messages.Clear()
         Return wizard
     End Function
@@ -51,7 +51,7 @@ Public Class RegistrationTests
     <Fact>
     Public Sub TryScreenNeedsTheTermsAccepted()
         Using wizard As New Wizard
-            wizard.Mode = 5
+            wizard.Mode = ProductActivation.Mode.TryApplication
             wizard.Run("ScreenSetup")
             Assert.True(wizard.Form.pnlTryApplication.Visible)
             Assert.False(wizard.Form.btnStartTrial.Enabled)
@@ -71,7 +71,7 @@ Public Class RegistrationTests
         Dim username As String = "user" & Wizard.NewCode()
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
             RegisterNewUser(wizard, username, "secret")
-            Assert.Equal(3, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.UnsuccessfulActivation, wizard.Mode)
         End Using
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
             wizard.Click(wizard.Form.btnAlreadyRegistered)
@@ -80,10 +80,10 @@ Public Class RegistrationTests
             wizard.Form.txtRegisteredPassword.Text = "wrong"
             wizard.Click(wizard.Form.btnAlreadyRegistered)
             Assert.Equal({Wizard.Settings.Text_PanelMain_Registration_InvalidUsername, Wizard.Settings.Text_PanelMain_Registration_InvalidPassword, Wizard.Settings.Text_PanelMain_Registration_InvalidUsernameAndPassword}, wizard.Messages)
-            Assert.Equal(10, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.CheckRegistration, wizard.Mode)
             wizard.Form.txtRegisteredPassword.Text = "secret"
             wizard.Click(wizard.Form.btnAlreadyRegistered)
-            Assert.Equal(3, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.UnsuccessfulActivation, wizard.Mode)
             Assert.True(wizard.Form.PicActFailure.Visible)
         End Using
     End Sub
@@ -93,14 +93,14 @@ Public Class RegistrationTests
         Dim taken As String = "user" & Wizard.NewCode()
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
             wizard.Click(wizard.Form.btnRegisterNow)
-            Assert.Equal(4, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.RegisterApplication, wizard.Mode)
             Dim country As ComboBox = CType(Field(wizard, "Country"), ComboBox)
             Assert.Equal({"", "France", "Germany", "United Kingdom", "United States"}, country.Items.Cast(Of String))
             Assert.Equal("*"c, CType(Field(wizard, "password"), TextBox).PasswordChar)
             Assert.IsType(Of CheckBox)(Field(wizard, "Newsletter"))
 
             wizard.Click(wizard.Form.btnContinue)
-            Assert.Equal(4, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.RegisterApplication, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Registration_Mandatory_Text, wizard.Form.ErrorProvider1.GetError(Field(wizard, "Username")))
             Assert.Equal(Wizard.Settings.CA_Registration_Mandatory_Select, wizard.Form.ErrorProvider1.GetError(country))
             Assert.Equal("", wizard.Form.ErrorProvider1.GetError(Field(wizard, "Company")))
@@ -110,14 +110,14 @@ Public Class RegistrationTests
             Field(wizard, "confirmpassword").Text = "two"
             country.SelectedIndex = 2
             wizard.Click(wizard.Form.btnContinue)
-            Assert.Equal(4, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.RegisterApplication, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Registration_Password_Mismatch, wizard.Form.ErrorProvider1.GetError(Field(wizard, "password")))
             Assert.Equal(Wizard.Settings.CA_Registration_Password_Mismatch, wizard.Form.ErrorProvider1.GetError(Field(wizard, "confirmpassword")))
             Assert.Equal("", wizard.Form.ErrorProvider1.GetError(Field(wizard, "Username")))
 
             Field(wizard, "confirmpassword").Text = "one"
             wizard.Click(wizard.Form.btnContinue)
-            Assert.Equal(3, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.UnsuccessfulActivation, wizard.Mode)
             Assert.Empty(wizard.Messages)
         End Using
         Using wizard As Wizard = RegistrationChoice(Wizard.NewCode())
@@ -140,7 +140,7 @@ Public Class RegistrationTests
             wizard.Form.txtLicense.Text = code
             wizard.Click(wizard.Form.btnActivate)
             Assert.Equal({"This code has already been registered."}, wizard.Messages)
-            Assert.Equal(1, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivateApplication, wizard.Mode)
             Assert.False(File.Exists(Path.Combine(Wizard.Folder, "license.dat")))
         End Using
     End Sub

@@ -4,16 +4,16 @@ Public Class StartTests
     <Fact>
     Public Sub StartOpensTheScreenTheLicenceStatusCallsFor()
         Using wizard As New Wizard
-            Assert.Equal(0, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivationRequired, wizard.Mode)
             Assert.True(wizard.Form.pnlActivationRequired.Visible)
             Assert.Equal("5.9.3", LicenseCheck.oProductActivation.Version)
         End Using
         Using wizard As Wizard = Wizard.WithStore("Type=Activated", "License=123456789012345")
-            Assert.Equal(7, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.DeactivateApplication, wizard.Mode)
             Assert.True(wizard.Form.pnlDeactivateApplication.Visible)
         End Using
         Using wizard As Wizard = Wizard.WithStore("Type=Removed")
-            Assert.Equal(0, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivationRequired, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Status_License_Removed, LicenseCheck.oProductActivation.LicenseSummary)
         End Using
     End Sub
@@ -37,7 +37,7 @@ Public Class StartTests
     <Fact>
     Public Sub TrialScreenShowsTheDaysLeft()
         Using wizard As Wizard = Wizard.WithStore("Type=Trial", "Expires=" & Date.Today.AddDays(12).ToString("yyyy-MM-dd"))
-            Assert.Equal(6, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.TrialApplication, wizard.Mode)
             Assert.Equal("Trial Left 12 days", wizard.Form.grpTrailPeriod.Text)
             Assert.Equal("Trial " & Wizard.Settings.Application_Name, wizard.Title)
             Assert.Equal(12, wizard.Form.uprgbar.Value)
@@ -45,20 +45,20 @@ Public Class StartTests
             Assert.False(wizard.Form.optTrialDeactivate.Visible)
             wizard.Form.optTrialActivate.Checked = True
             wizard.Click(wizard.Form.btnContinue)
-            Assert.Equal(1, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.ActivateApplication, wizard.Mode)
         End Using
     End Sub
 
     <Fact>
     Public Sub ExpiredLeaseOffersDeactivationAndAnEmptyBar()
         Using wizard As Wizard = Wizard.WithStore("Type=Lease", "License=123456789012345", "Expires=" & Date.Today.AddDays(-3).ToString("yyyy-MM-dd"))
-            Assert.Equal(6, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.TrialApplication, wizard.Mode)
             Assert.Equal(Wizard.Settings.CA_Lease_Expired, wizard.Form.grpTrailPeriod.Text)
             Assert.Equal(0, wizard.Form.uprgbar.Value)
             Assert.False(wizard.Form.optTrialTry.Visible)
             wizard.Form.optTrialDeactivate.Checked = True
             wizard.Click(wizard.Form.btnContinue)
-            Assert.Equal(7, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.DeactivateApplication, wizard.Mode)
             Assert.True(wizard.Form.btnBack.Visible)
         End Using
     End Sub
@@ -66,7 +66,7 @@ Public Class StartTests
     <Fact>
     Public Sub UsesTrialCountsUses()
         Using wizard As Wizard = Wizard.WithStore("Type=Uses", "Uses=1")
-            Assert.Equal(6, wizard.Mode)
+            Assert.Equal(ProductActivation.Mode.TrialApplication, wizard.Mode)
             Assert.Equal("Lease Left 1 use", wizard.Form.grpTrailPeriod.Text)
         End Using
     End Sub

@@ -60,13 +60,13 @@ Friend Class Wizard
         End Get
     End Property
 
-    ''' <summary>The wizard's screen mode (0 activation required ... 12 export certificate).</summary>
-    Public Property Mode() As Short
+    ''' <summary>The wizard's screen mode.</summary>
+    Public Property Mode() As ProductActivation.Mode
         Get
-            Return CShort(ModeField.GetValue(Form))
+            Return CType(ModeField.GetValue(Form), ProductActivation.Mode)
         End Get
-        Set(ByVal value As Short)
-            ModeField.SetValue(Form, value)
+        Set(ByVal value As ProductActivation.Mode)
+            ModeField.SetValue(Form, CShort(value))
         End Set
     End Property
 
