@@ -131,9 +131,7 @@ Partial Public Class ProductActivation
                 ' ApplicationException. At this point the license has already been removed and the
                 ' success message has been shown.
                 If Not (workInstallationID = "") Then
-                    Dim appException As System.ApplicationException = _
-                        New System.ApplicationException(workInstallationID)
-                    Throw appException
+                    Throw New System.ApplicationException(workInstallationID)
                 End If
 
                 txtInstallationID2.Text = oProductActivation.ReformatString(strInstallationID, 4, "-"c)
@@ -272,7 +270,7 @@ Partial Public Class ProductActivation
     End Sub
 
     Private Sub RunApplication()
-        Dim strProcessName As String = mApplicationPath & "\" & My.Settings.Application_Exe.ToString
+        Dim strProcessName As String = mApplicationPath & "\" & My.Settings.Application_Exe
         Dim strArguements As String = My.Settings.Application_Parameter
 
         Try

@@ -228,8 +228,7 @@ Partial Public Class ProductActivation
         If CDec(oProductActivation.Version.Replace(".", "")) >= 593 Then
             nHostReturn = oProductActivation.nGetHostName()
             If nHostReturn <> 0 Then
-                Dim emg As New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
-                Throw emg
+                Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
             End If
         End If
     End Sub

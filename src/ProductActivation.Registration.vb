@@ -251,7 +251,6 @@ Partial Public Class ProductActivation
         Dim RegDefinition As String
         Dim strLicenseNumber As String
 
-        Dim erApp As ApplicationException
         Dim ComboData As String
         Dim comboXmlReader As System.Xml.XmlReader
         Dim ctlControl As Control
@@ -277,9 +276,7 @@ Partial Public Class ProductActivation
         Catch ex As Exception
             Timer1.Enabled = False
             PanelProgress.Visible = False
-            erApp = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
-
-            Throw erApp
+            Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
         End Try
 
         sr = New StringReader(oProductActivation.Decrypt(RegDefinition))
@@ -366,9 +363,7 @@ Partial Public Class ProductActivation
                     Catch ex As Exception
                         Timer1.Enabled = False
                         PanelProgress.Visible = False
-                        erApp = New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
-
-                        Throw erApp
+                        Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
                     End Try
                     comboXmlReader = LoadXMLReader(oProductActivation.Decrypt(ComboData))
                     Call LoadComboBox(comboXmlReader, CType(newTextBox, ComboBox))
@@ -456,7 +451,6 @@ Partial Public Class ProductActivation
         Dim RegError As String
         Dim strTempString As String
         Dim arrCustInfo() As String = {""}
-        Dim erApp As ApplicationException
         Dim strMyXmlDsString As IO.StringWriter
         Dim rKey As String
         Dim RegData As String
@@ -504,7 +498,7 @@ Partial Public Class ProductActivation
             End If
 
             ' An empty text box is flagged only when its mandatory flag is "1".
-            If TypeOf ctlControl Is TextBox AndAlso CType(ctlControl, TextBox).Text = "" Then
+            If TypeOf ctlControl Is TextBox AndAlso ctlControl.Text = "" Then
                 If arrCustInfo(1) = "1" Then
                     ErrorProvider1.SetError(ctlControl, My.Settings.CA_Registration_Mandatory_Text)
                     pRegErrFlag = True
@@ -574,7 +568,7 @@ Partial Public Class ProductActivation
                         arrCustInfo = ctlControl.Tag.ToString.Split("|"c)
                     End If
                     If (TypeOf ctlControl Is TextBox AndAlso MyXmlRow("Displayname").ToString = arrCustInfo(0)) Then
-                        MyXmlRow("value") = CType(ctlControl, TextBox).Text
+                        MyXmlRow("value") = ctlControl.Text
                         Exit For
                     End If
                     If (TypeOf ctlControl Is ComboBox AndAlso MyXmlRow("Displayname").ToString = arrCustInfo(0)) Then
@@ -618,8 +612,7 @@ Partial Public Class ProductActivation
 
             ' reports name of non function API
             If RegError <> "" Then
-                erApp = New ApplicationException(RegError)
-                Throw erApp
+                Throw New ApplicationException(RegError)
             End If
 
             strInstallationKey = ""
@@ -636,8 +629,7 @@ Partial Public Class ProductActivation
 
             ' reports name of non function API
             If RegError <> "" Then
-                erApp = New ApplicationException(RegError)
-                Throw erApp
+                Throw New ApplicationException(RegError)
             End If
 
 

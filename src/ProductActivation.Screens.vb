@@ -86,8 +86,7 @@ Partial Public Class ProductActivation
                 End Try
 
                 If ErrMsg <> "" Then
-                    Dim ExceptionError As New ApplicationException(ErrMsg)
-                    Throw ExceptionError
+                    Throw New ApplicationException(ErrMsg)
                 End If
                 txtInstallationID.Text = oProductActivation.ReformatString(strInstallationID, 4, "-"c)
 
@@ -238,8 +237,7 @@ Partial Public Class ProductActivation
                 End Try
 
                 If ErrMsg <> "" Then
-                    Dim ExceptionError As New ApplicationException(ErrMsg)
-                    Throw ExceptionError
+                    Throw New ApplicationException(ErrMsg)
                 End If
                 txtInstallationID.Text = oProductActivation.ReformatString(strInstallationID, 4, "-"c)
 
@@ -282,8 +280,7 @@ Partial Public Class ProductActivation
                 End Try
 
                 If ErrMsg <> "" Then
-                    Dim ExceptionError As New ApplicationException(ErrMsg)
-                    Throw ExceptionError
+                    Throw New ApplicationException(ErrMsg)
                 End If
                 txtInstallationID3.Text = oProductActivation.ReformatString(strInstallationID, 4, "-"c)
 

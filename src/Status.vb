@@ -37,7 +37,6 @@ Public Class Status
 
         Dim nRet As Integer
         Dim nCount As Integer
-        Dim oException1 As ApplicationException
         Dim sException2 As String
         Dim sText As String
 
@@ -72,8 +71,7 @@ Public Class Status
         End Try
 
         If sException2 <> "" Then
-            oException1 = New ApplicationException(sException2)
-            Throw oException1
+            Throw New ApplicationException(sException2)
         End If
 
         strHostName = Dns.GetHostName()
@@ -220,19 +218,16 @@ Public Class Status
                 sProxyPassword = ""
             End If
 
-            Dim passProxyPort As String = sProxyPort
-            Dim passPortNumber As Integer = CInt(sPortNumber)
-            Dim passProxyUsername As String = sProxyUsername
-            Dim passProxyPassword As String = sProxyPassword
+            Dim nPortNumber As Integer = CInt(sPortNumber)
 
 
             ' The file is written before the in-memory values change, so if SaveProxyFile throws,
             ' the properties keep their old settings.
-            oProductActivation.SaveProxyFile(passProxyPort, passPortNumber, passProxyUsername, passProxyPassword)
-            oProductActivation.ProxyPort = passProxyPort
-            oProductActivation.PortNumber = passPortNumber
-            oProductActivation.ProxyUsername = passProxyUsername
-            oProductActivation.ProxyPassword = passProxyPassword
+            oProductActivation.SaveProxyFile(sProxyPort, nPortNumber, sProxyUsername, sProxyPassword)
+            oProductActivation.ProxyPort = sProxyPort
+            oProductActivation.PortNumber = nPortNumber
+            oProductActivation.ProxyUsername = sProxyUsername
+            oProductActivation.ProxyPassword = sProxyPassword
 
         Else
             'Proxy connection not required

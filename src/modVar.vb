@@ -23,8 +23,7 @@ Module modVar
             ' Credentials are attached only when a user name is given, and the password may be
             ' empty.
             If oProductActivation.ProxyUsername <> "" Then
-                Dim newCredentials As System.Net.NetworkCredential = New System.Net.NetworkCredential(oProductActivation.ProxyUsername, oProductActivation.ProxyPassword, Nothing)
-                oWebp.Credentials = newCredentials
+                oWebp.Credentials = New System.Net.NetworkCredential(oProductActivation.ProxyUsername, oProductActivation.ProxyPassword, Nothing)
             End If
             parmoCA.Proxy = oWebp
         Else
@@ -35,12 +34,10 @@ Module modVar
     Public Function GetProxyServerName() As String
 
         'This will get the default machine proxy and retrieve the proxy name.
-        Dim objProxy As New System.Net.WebProxy
-
         ' Any failure, such as no default proxy address, returns "Not Specified" instead of
         ' raising an exception.
         Try
-            Return objProxy.GetDefaultProxy.Address.Host.ToString
+            Return System.Net.WebProxy.GetDefaultProxy.Address.Host
         Catch
             Return "Not Specified"
         End Try
@@ -50,11 +47,9 @@ Module modVar
     Public Function GetProxyServerPort() As String
 
         'This will get the default machine proxy and retrieve the proxy port.
-        Dim objProxy As New System.Net.WebProxy
-
         ' Can also return "Not Specified", so check before treating the result as a number.
         Try
-            Return objProxy.GetDefaultProxy.Address.Port.ToString
+            Return System.Net.WebProxy.GetDefaultProxy.Address.Port.ToString
         Catch
             Return "Not Specified"
         End Try
