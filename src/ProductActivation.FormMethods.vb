@@ -75,7 +75,7 @@ Partial Public Class ProductActivation
 
         ' Methods 0 and 2 go to manual deactivation. Methods 1 and 3 go to certificate export.
         ' Any other value keeps the current ScreenMode and redraws that screen.
-        Select Case workGetActivationMethod
+        Select Case nActivationMethod
             Case 0, 2
                 ScreenMode = Mode.ManualDeactivation
             Case 1, 3
@@ -116,22 +116,22 @@ Partial Public Class ProductActivation
                 Dim strInstallationID As String
                 strInstallationID = ""
 
-                Dim workInstallationID As String
-                workInstallationID = ""
+                Dim ErrMsg As String
+                ErrMsg = ""
 
                 Try
                     returnResult = oProductActivation.nDisplayInstallationID(strInstallationID)
                     If Not (returnResult = 0) Then
-                        workInstallationID = "nDisplayInstallationID: Execution error [ returnResult=" + returnResult.ToString() + "]"
+                        ErrMsg = "nDisplayInstallationID: Execution error [ returnResult=" + returnResult.ToString() + "]"
                     End If
                 Catch ex As Exception
-                    workInstallationID = "nDisplayInstallationID: Execution error [" + ex.Message + "]"
+                    ErrMsg = "nDisplayInstallationID: Execution error [" + ex.Message + "]"
                 End Try
                 ' A non-zero return and an exception both end up as one message, raised as an
                 ' ApplicationException. At this point the license has already been removed and the
                 ' success message has been shown.
-                If Not (workInstallationID = "") Then
-                    Throw New System.ApplicationException(workInstallationID)
+                If Not (ErrMsg = "") Then
+                    Throw New System.ApplicationException(ErrMsg)
                 End If
 
                 txtInstallationID2.Text = oProductActivation.ReformatString(strInstallationID, 4, "-"c)
@@ -338,10 +338,10 @@ Partial Public Class ProductActivation
     Private Sub btnExportCertificate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExportCertificate.Click
         Dim dlgResult As DialogResult
         Dim strLicenseCertificate As String
-        Dim workLicenseKey As String = oProductActivation.RemoveDelimiters(txtExportLN.Text)
+        Dim strLicenseNumber As String = oProductActivation.RemoveDelimiters(txtExportLN.Text)
         ' The key must be all digits and 15 or 18 long after delimiters are removed. These are the
         ' same two lengths Display_LicenseCode formats.
-        If workLicenseKey = "" Or (Not (workLicenseKey.Length = 15 Or workLicenseKey.Length = 18)) Or Not IsNumeric(workLicenseKey) Then
+        If strLicenseNumber = "" Or (Not (strLicenseNumber.Length = 15 Or strLicenseNumber.Length = 18)) Or Not IsNumeric(strLicenseNumber) Then
             MessageBox.Show(My.Settings.CA_Cannot_Retrieve_Deactiavate, My.Settings.CA_Information)
             Exit Sub
         End If
@@ -349,7 +349,7 @@ Partial Public Class ProductActivation
         dlgResult = MessageBox.Show("Are you sure?", My.Settings.CA_Information, MessageBoxButtons.YesNo)
         If dlgResult = DialogResult.Yes Then
             strLicenseCertificate = ""
-            If oProductActivation.nExportLicense(workLicenseKey, strLicenseCertificate) = 0 Then
+            If oProductActivation.nExportLicense(strLicenseNumber, strLicenseCertificate) = 0 Then
                 MessageBox.Show(My.Settings.Text_PanelMain_DeActivateApplication_Successful, My.Settings.CA_Information)
                 Me.txtExportCertificate.Text = strLicenseCertificate
                 ' Export happens once per screen. A non-zero result from nExportLicense shows no

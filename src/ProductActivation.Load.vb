@@ -20,9 +20,9 @@ Partial Public Class ProductActivation
         Dim LicenseDisplayPeriods As String
         Dim iLicensePeriod As Integer
         Dim ActivationLicensePeriod As String
-        Dim TrialPeriod3 As String
+        Dim TrialTryText As String
         Dim strStatusDescription As String
-        Dim ProxyPort As String
+        Dim ProxyServer As String
         Dim PortNumber As Integer
         Dim ProxyUsername As String
         Dim ProxyPassword As String
@@ -134,18 +134,18 @@ Partial Public Class ProductActivation
             If iLicensePeriod = 1 Then
                 If LicenseDisplayPeriods = "Day" Then
                     ActivationLicensePeriod = My.Settings.Text_TrialLeft1
-                    TrialPeriod3 = My.Settings.Text_PanelMain_TrialActivate_Try1
+                    TrialTryText = My.Settings.Text_PanelMain_TrialActivate_Try1
                 Else
                     ActivationLicensePeriod = My.Settings.Text_TrialLeft3
-                    TrialPeriod3 = My.Settings.Text_PanelMain_TrialActivate_Try3
+                    TrialTryText = My.Settings.Text_PanelMain_TrialActivate_Try3
                 End If
             Else
                 If LicenseDisplayPeriods = "Day" Then
                     ActivationLicensePeriod = My.Settings.Text_TrialLeft2
-                    TrialPeriod3 = My.Settings.Text_PanelMain_TrialActivate_Try2
+                    TrialTryText = My.Settings.Text_PanelMain_TrialActivate_Try2
                 Else
                     ActivationLicensePeriod = My.Settings.Text_TrialLeft4
-                    TrialPeriod3 = My.Settings.Text_PanelMain_TrialActivate_Try4
+                    TrialTryText = My.Settings.Text_PanelMain_TrialActivate_Try4
                 End If
             End If
             'Replace the user selected part of the license period text with the correct language
@@ -168,9 +168,9 @@ Partial Public Class ProductActivation
             End Select
 
 
-            TrialPeriod3 = Replace(TrialPeriod3, "[PeriodType]", LicenseDisplayName)
-            TrialPeriod3 = Replace(TrialPeriod3, "[Application]", My.Settings.Application_Name)
-            TrialPeriod3 = Replace(TrialPeriod3, "[PeriodLength]", iLicensePeriod.ToString)
+            TrialTryText = Replace(TrialTryText, "[PeriodType]", LicenseDisplayName)
+            TrialTryText = Replace(TrialTryText, "[Application]", My.Settings.Application_Name)
+            TrialTryText = Replace(TrialTryText, "[PeriodLength]", iLicensePeriod.ToString)
 
             ' This tests the raw LicensePeriod, so the try option is hidden whenever no period is
             ' left, including Evaluation-Ok with 0.
@@ -178,7 +178,7 @@ Partial Public Class ProductActivation
                 optTrialTry.Enabled = False : optTrialTry.Visible = False
             End If
             optTrialActivate.Text = My.Settings.Text_PanelMain_TrialActivate_Activate & " " & My.Settings.Application_Name
-            optTrialTry.Text = TrialPeriod3
+            optTrialTry.Text = TrialTryText
             optTrialBuy.Text = My.Settings.Text_PanelMain_TrialActivate_Buy & " " & My.Settings.Application_Name
             optTrialDeactivate.Text = My.Settings.Text_PanelMain_TrialActivate_Deactivate & " " & My.Settings.Application_Name
 
@@ -188,15 +188,15 @@ Partial Public Class ProductActivation
         End If
 
         ' Check if proxy connection is present and set the settings accordingly
-        ProxyPort = ""
+        ProxyServer = ""
         PortNumber = 0
         ProxyUsername = ""
         ProxyPassword = ""
-        oProductActivation.ReadProxyFile(ProxyPort, PortNumber, ProxyUsername, ProxyPassword)
+        oProductActivation.ReadProxyFile(ProxyServer, PortNumber, ProxyUsername, ProxyPassword)
         ' Proxy values are copied only when a proxy port was read. Credentials are copied only
         ' when there is also a user name, so a password without a user name is ignored.
-        If Not ProxyPort = "" Then
-            oProductActivation.ProxyPort = ProxyPort
+        If Not ProxyServer = "" Then
+            oProductActivation.ProxyServer = ProxyServer
             oProductActivation.PortNumber = PortNumber
             If Not ProxyUsername = "" Then
                 oProductActivation.ProxyUsername = ProxyUsername
@@ -275,9 +275,9 @@ Partial Public Class ProductActivation
 
         'display the text according to the Activation Method
         Try
-            workGetActivationMethod = oProductActivation.nGetActivationMethod()
+            nActivationMethod = oProductActivation.nGetActivationMethod()
         Catch excMethod As Exception
-            workGetActivationMethod = 0
+            nActivationMethod = 0
         End Try
 
         'Select the required license activation/deactivation panel
@@ -368,11 +368,11 @@ Partial Public Class ProductActivation
             .AutoSize = True
         End With
         ' Captured after grpLeft is sized; the positions below are based on it.
-        sx1 = grpLeft.Size.Width
-        sy1 = grpLeft.Size.Height
+        LeftPanelWidth = grpLeft.Size.Width
+        LeftPanelHeight = grpLeft.Size.Height
 
         With grpTop
-            .Location = New System.Drawing.Point(sx1 + 4, 1)
+            .Location = New System.Drawing.Point(LeftPanelWidth + 4, 1)
             .Size = New System.Drawing.Size(482, 42)
             .AutoSize = True
         End With
@@ -380,7 +380,7 @@ Partial Public Class ProductActivation
         With grpBottom
             ' Bottom-aligns grpBottom with grpLeft, using grpBottom's height from before it is
             ' resized to 48.
-            .Location = New System.Drawing.Point(sx1 + 4, sy1 - grpBottom.Size.Height)
+            .Location = New System.Drawing.Point(LeftPanelWidth + 4, LeftPanelHeight - grpBottom.Size.Height)
             .Size = New System.Drawing.Size(482, 48)
             .AutoSize = True
         End With

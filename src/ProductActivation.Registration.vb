@@ -254,7 +254,7 @@ Partial Public Class ProductActivation
         Dim ComboData As String
         Dim comboXmlReader As System.Xml.XmlReader
         Dim ctlControl As Control
-        Dim MyXmlDs As DataRow
+        Dim MyXmlRow As DataRow
         Dim sr As StringReader
         Dim numTextBoxes As Integer
 
@@ -286,7 +286,7 @@ Partial Public Class ProductActivation
         numTextBoxes = 0
 
 
-        Dim newTextBox As System.Windows.Forms.Control
+        Dim newField As System.Windows.Forms.Control
 
         ''Added for to show "Register" label at top of the panel9 start
         tblPanel1.Controls.Clear()
@@ -325,107 +325,107 @@ Partial Public Class ProductActivation
         Dim strFieldType As String
         ' FieldType "1" to "5" adds a label and input pair. Any other value adds nothing for that
         ' row.
-        For Each MyXmlDs In ds.Tables(0).Rows()
+        For Each MyXmlRow In ds.Tables(0).Rows()
             Application.DoEvents()
-            strFieldType = MyXmlDs("FieldType").ToString
+            strFieldType = MyXmlRow("FieldType").ToString
 
             Select Case strFieldType
                 Case "1" ' Text Field
-                    newTextBox = New TextBox
+                    newField = New TextBox
                     ctlControl = New Label
 
                     ' maxlength must convert to an integer, or CInt throws and setup stops.
-                    CType(newTextBox, TextBox).MaxLength = CInt(MyXmlDs("maxlength"))
+                    CType(newField, TextBox).MaxLength = CInt(MyXmlRow("maxlength"))
                     ' The Tag holds "Displayname|Manditory|Fieldname". Registration_Process splits
                     ' it on "|" and reads index 1 as the mandatory flag and index 2 as the field
                     ' name, so a display name that contains "|" shifts both.
-                    newTextBox.Tag = MyXmlDs("Displayname").ToString & "|" & MyXmlDs("Manditory").ToString & "|" & MyXmlDs("Fieldname").ToString
+                    newField.Tag = MyXmlRow("Displayname").ToString & "|" & MyXmlRow("Manditory").ToString & "|" & MyXmlRow("Fieldname").ToString
 
-                    ctlControl.Text = MyXmlDs("Displayname").ToString
+                    ctlControl.Text = MyXmlRow("Displayname").ToString
                     ctlControl.Margin = New Padding(5, 6, 0, 0)
-                    newTextBox.Margin = New Padding(10, 0, 100, 0)
+                    newField.Margin = New Padding(10, 0, 100, 0)
 
                     ' Place them within the main panel, and give tabbing order
-                    newTextBox.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+                    newField.Anchor = AnchorStyles.Left Or AnchorStyles.Right
 
                     tblPanel1.Controls.Add(ctlControl)
-                    tblPanel1.Controls.Add(newTextBox)
+                    tblPanel1.Controls.Add(newField)
 
                 Case "2" ' Combo Box
-                    newTextBox = New ComboBox
+                    newField = New ComboBox
                     ctlControl = New Label
 
-                    newTextBox.Tag = MyXmlDs("Displayname").ToString & "|" & MyXmlDs("Manditory").ToString & "|" & MyXmlDs("Fieldname").ToString
+                    newField.Tag = MyXmlRow("Displayname").ToString & "|" & MyXmlRow("Manditory").ToString & "|" & MyXmlRow("Fieldname").ToString
 
-                    ctlControl.Text = MyXmlDs("Displayname").ToString
+                    ctlControl.Text = MyXmlRow("Displayname").ToString
                     Try
-                        ComboData = oCA.GetComboData(oProductActivation.Encrypt(MyXmlDs("Options").ToString))
+                        ComboData = oCA.GetComboData(oProductActivation.Encrypt(MyXmlRow("Options").ToString))
                     Catch ex As Exception
                         Timer1.Enabled = False
                         PanelProgress.Visible = False
                         Throw New ApplicationException(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30)
                     End Try
                     comboXmlReader = LoadXMLReader(oProductActivation.Decrypt(ComboData))
-                    Call LoadComboBox(comboXmlReader, CType(newTextBox, ComboBox))
+                    Call LoadComboBox(comboXmlReader, CType(newField, ComboBox))
                     ' DropDownList limits the entry to the items loaded from the service.
-                    CType(newTextBox, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList
+                    CType(newField, ComboBox).DropDownStyle = ComboBoxStyle.DropDownList
                     ' Setting index 0 needs at least one item. An options list that comes back
                     ' empty makes this assignment throw.
-                    CType(newTextBox, ComboBox).SelectedIndex = 0
+                    CType(newField, ComboBox).SelectedIndex = 0
                     ctlControl.Margin = New Padding(5, 6, 0, 0)
-                    newTextBox.Margin = New Padding(10, 0, 100, 0)
+                    newField.Margin = New Padding(10, 0, 100, 0)
 
                     ' Place them within the main panel, and give tabbing order
-                    newTextBox.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+                    newField.Anchor = AnchorStyles.Left Or AnchorStyles.Right
 
                     tblPanel1.Controls.Add(ctlControl)
-                    tblPanel1.Controls.Add(newTextBox)
+                    tblPanel1.Controls.Add(newField)
                 Case "3" ' Date Entry
                     ' Place them within the main panel, and give tabbing order
-                    newTextBox = New TextBox
+                    newField = New TextBox
                     ctlControl = New Label
 
-                    CType(newTextBox, TextBox).MaxLength = CInt(MyXmlDs("maxlength"))
-                    newTextBox.Tag = MyXmlDs("Displayname").ToString & "|" & MyXmlDs("Manditory").ToString & "|" & MyXmlDs("Fieldname").ToString
+                    CType(newField, TextBox).MaxLength = CInt(MyXmlRow("maxlength"))
+                    newField.Tag = MyXmlRow("Displayname").ToString & "|" & MyXmlRow("Manditory").ToString & "|" & MyXmlRow("Fieldname").ToString
 
-                    ctlControl.Text = MyXmlDs("Displayname").ToString
+                    ctlControl.Text = MyXmlRow("Displayname").ToString
                     ctlControl.Margin = New Padding(5, 6, 0, 0)
-                    newTextBox.Margin = New Padding(10, 0, 100, 0)
+                    newField.Margin = New Padding(10, 0, 100, 0)
 
                     tblPanel1.Controls.Add(ctlControl)
-                    tblPanel1.Controls.Add(newTextBox)
+                    tblPanel1.Controls.Add(newField)
                 Case "4" ' Password
-                    newTextBox = New TextBox
+                    newField = New TextBox
                     ctlControl = New Label
 
-                    CType(newTextBox, TextBox).MaxLength = CInt(MyXmlDs("maxlength"))
-                    CType(newTextBox, TextBox).PasswordChar = "*"c
-                    newTextBox.Tag = MyXmlDs("Displayname").ToString & "|" & MyXmlDs("Manditory").ToString & "|" & MyXmlDs("Fieldname").ToString
+                    CType(newField, TextBox).MaxLength = CInt(MyXmlRow("maxlength"))
+                    CType(newField, TextBox).PasswordChar = "*"c
+                    newField.Tag = MyXmlRow("Displayname").ToString & "|" & MyXmlRow("Manditory").ToString & "|" & MyXmlRow("Fieldname").ToString
 
-                    ctlControl.Text = MyXmlDs("Displayname").ToString
+                    ctlControl.Text = MyXmlRow("Displayname").ToString
                     ctlControl.Margin = New Padding(5, 6, 0, 0)
-                    newTextBox.Margin = New Padding(10, 0, 100, 0)
+                    newField.Margin = New Padding(10, 0, 100, 0)
 
                     tblPanel1.Controls.Add(ctlControl)
-                    tblPanel1.Controls.Add(newTextBox)
+                    tblPanel1.Controls.Add(newField)
                     numTextBoxes += 1
                 Case "5" ' Checkbox
-                    newTextBox = New CheckBox
+                    newField = New CheckBox
                     ctlControl = New Label
-                    newTextBox.Tag = MyXmlDs("Displayname").ToString & "|" & MyXmlDs("Manditory").ToString & "|" & MyXmlDs("Fieldname").ToString
+                    newField.Tag = MyXmlRow("Displayname").ToString & "|" & MyXmlRow("Manditory").ToString & "|" & MyXmlRow("Fieldname").ToString
 
-                    newTextBox.Text = MyXmlDs("Displayname").ToString
+                    newField.Text = MyXmlRow("Displayname").ToString
                     ' The checkbox carries its own caption, so the label stays empty and only
                     ' holds the left column.
                     ctlControl.Text = ""
                     ctlControl.Margin = New Padding(5, 6, 0, 0)
-                    newTextBox.Margin = New Padding(10, 0, 100, 0)
+                    newField.Margin = New Padding(10, 0, 100, 0)
 
                     ' Place them within the main panel, and give tabbing order
-                    newTextBox.Anchor = AnchorStyles.Left Or AnchorStyles.Right
+                    newField.Anchor = AnchorStyles.Left Or AnchorStyles.Right
 
                     tblPanel1.Controls.Add(ctlControl)
-                    tblPanel1.Controls.Add(newTextBox)
+                    tblPanel1.Controls.Add(newField)
                     numTextBoxes += 1
             End Select
         Next
@@ -449,7 +449,7 @@ Partial Public Class ProductActivation
         Dim ctlTextBoxRegConfirmPassword As New Control
         Dim ctlTextBoxRegUserame As New Control
         Dim RegError As String
-        Dim strTempString As String
+        Dim strEncryptedKey As String
         Dim arrCustInfo() As String = {""}
         Dim strMyXmlDsString As IO.StringWriter
         Dim rKey As String
@@ -526,10 +526,10 @@ Partial Public Class ProductActivation
 
 
         If Not IsNothing(ctlTextBoxRegUserame) Then
-            Dim strTemp As String
+            Dim strUsernameReply As String
 
             Try
-                strTemp = oCA.CheckUserName(oProductActivation.Encrypt(ctlTextBoxRegUserame.Text))
+                strUsernameReply = oCA.CheckUserName(oProductActivation.Encrypt(ctlTextBoxRegUserame.Text))
 
             Catch
                 Timer1.Enabled = False
@@ -537,9 +537,9 @@ Partial Public Class ProductActivation
                 MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
                 Exit Function
             End Try
-            strTemp = oProductActivation.Decrypt(strTemp)
+            strUsernameReply = oProductActivation.Decrypt(strUsernameReply)
             ' The decrypted reply "YES" means the name is already taken.
-            If strTemp = "YES" Then
+            If strUsernameReply = "YES" Then
                 ErrorProvider1.SetError(ctlTextBoxRegUserame, My.Settings.CA_Registration_Username_NotUnique)
                 pRegErrFlag = True
 
@@ -638,13 +638,13 @@ Partial Public Class ProductActivation
             rKey = strComputerKey + strLicenseNumber + strInstallationKey
             ' Both the form data and the combined key are encrypted before they are sent.
             RegData = oProductActivation.Encrypt(strMyXmlDsString.ToString)
-            strTempString = oProductActivation.Encrypt(rKey)
+            strEncryptedKey = oProductActivation.Encrypt(rKey)
 
 
             System.Windows.Forms.Application.DoEvents()
 
             Try
-                oCA.RegActivate(RegData, strTempString)
+                oCA.RegActivate(RegData, strEncryptedKey)
             Catch ex As Exception
                 MessageBox.Show(My.Settings.CA_CPROT_ERROR_RETURN_CODE_30, My.Settings.CA_Information)
                 Exit Function

@@ -310,9 +310,8 @@ Partial Public Class ProductActivation
 
         With PanelSelected
             .Visible = True
-            ' The panel is placed 4 pixels right of sx1 and 43 down. For example sx1 = 10 puts it
-            ' at (14, 43).
-            .Location = New System.Drawing.Point(sx1 + 4, 43)
+            ' The panel is placed 4 pixels right of the left panel and 43 down.
+            .Location = New System.Drawing.Point(LeftPanelWidth + 4, 43)
             .Size = New System.Drawing.Size(482, 316)
             ' AutoSize lets the panel grow past 482x316 to fit its contents.
             .AutoSize = True
@@ -493,7 +492,7 @@ CleanupDone:
         Dim ExceptionError As Exception
         Dim lp As Integer
 
-        Dim blnreturnvalue As System.Windows.Forms.DialogResult
+        Dim dlgResult As System.Windows.Forms.DialogResult
 
 
         LicenseCode = oProductActivation.RemoveDelimiters(txtLicense.Text)
@@ -553,8 +552,8 @@ CleanupDone:
                     Case "REGISTERED"
                         System.Windows.Forms.MessageBox.Show("This code has already been registered.", My.Settings.Application_Name, System.Windows.Forms.MessageBoxButtons.OK)
                     Case "ALLOWED"
-                        blnreturnvalue = System.Windows.Forms.MessageBox.Show(My.Settings.Text_Registration_option, My.Settings.Application_Name, System.Windows.Forms.MessageBoxButtons.YesNo)
-                        If blnreturnvalue = System.Windows.Forms.DialogResult.Yes Then
+                        dlgResult = System.Windows.Forms.MessageBox.Show(My.Settings.Text_Registration_option, My.Settings.Application_Name, System.Windows.Forms.MessageBoxButtons.YesNo)
+                        If dlgResult = System.Windows.Forms.DialogResult.Yes Then
                             ScreenMode = Mode.CheckRegistration
                             ScreenSetup()
                             'Call Registration Screen

@@ -30,12 +30,8 @@ Partial Public Class ProductActivation
     Private TrialType As String
     Private blnUnlockCode As Boolean 'accepting an Unlock Code from the Manual Unlock Link, not the typical License Code
     Private blnCreateForm As Boolean ' Whether we are making a form using this library
-    ''' <summary>
-    ''' As an Integer this percentage cannot hold fractions, so a value such as 112.5 cannot be
-    ''' stored and would have to be rounded.
-    ''' </summary>
-    Private sx1 As Integer 'This is the percentage used on screen one to scale the size the screen is drawn
-    Private sy1 As Integer 'Same as above
+    Private LeftPanelWidth As Integer 'The width of grpLeft; the other panels are placed right of it
+    Private LeftPanelHeight As Integer 'The height of grpLeft; grpBottom is aligned to its bottom
     Private blnReadLicense As Boolean ' If we are trying to read and use a license code when this form is loaded?
     ''' <summary>
     ''' Like the other Boolean flags without an initializer, this starts as False.
@@ -45,7 +41,7 @@ Partial Public Class ProductActivation
     ''' The explicit zero matches the default for Integer, so every new form starts from the same
     ''' method value.
     ''' </summary>
-    Private workGetActivationMethod As Integer = 0
+    Private nActivationMethod As Integer = 0
     ''' <summary>
     ''' The explicit False matches the default for Boolean, so each new form starts with
     ''' deactivation unset.

@@ -45,8 +45,8 @@ Partial Class Status
         Me.lblProxyUsername = New System.Windows.Forms.Label()
         Me.txtPortNumber = New System.Windows.Forms.TextBox()
         Me.lblPortNumber = New System.Windows.Forms.Label()
-        Me.txtProxyPort = New System.Windows.Forms.TextBox()
-        Me.lblProxyPort = New System.Windows.Forms.Label()
+        Me.txtProxyServer = New System.Windows.Forms.TextBox()
+        Me.lblProxyServer = New System.Windows.Forms.Label()
         Me.chkProxy = New System.Windows.Forms.CheckBox()
         Me.lnklblDiagnostics = New System.Windows.Forms.LinkLabel()
         Me.btnClose = New System.Windows.Forms.Button()
@@ -193,8 +193,8 @@ Partial Class Status
         Me.tabProxy.Controls.Add(Me.lblProxyUsername)
         Me.tabProxy.Controls.Add(Me.txtPortNumber)
         Me.tabProxy.Controls.Add(Me.lblPortNumber)
-        Me.tabProxy.Controls.Add(Me.txtProxyPort)
-        Me.tabProxy.Controls.Add(Me.lblProxyPort)
+        Me.tabProxy.Controls.Add(Me.txtProxyServer)
+        Me.tabProxy.Controls.Add(Me.lblProxyServer)
         Me.tabProxy.Controls.Add(Me.chkProxy)
         Me.tabProxy.Location = New System.Drawing.Point(4, 22)
         Me.tabProxy.Name = "tabProxy"
@@ -273,20 +273,20 @@ Partial Class Status
         Me.lblPortNumber.TabIndex = 8
         Me.lblPortNumber.Text = "Port:"
         '
-        'txtProxyPort
+        'txtProxyServer
         '
-        Me.txtProxyPort.Location = New System.Drawing.Point(3, 65)
-        Me.txtProxyPort.Name = "txtProxyPort"
-        Me.txtProxyPort.Size = New System.Drawing.Size(213, 21)
-        Me.txtProxyPort.TabIndex = 7
+        Me.txtProxyServer.Location = New System.Drawing.Point(3, 65)
+        Me.txtProxyServer.Name = "txtProxyServer"
+        Me.txtProxyServer.Size = New System.Drawing.Size(213, 21)
+        Me.txtProxyServer.TabIndex = 7
         '
-        'lblProxyPort
+        'lblProxyServer
         '
-        Me.lblProxyPort.Location = New System.Drawing.Point(0, 45)
-        Me.lblProxyPort.Name = "lblProxyPort"
-        Me.lblProxyPort.Size = New System.Drawing.Size(223, 16)
-        Me.lblProxyPort.TabIndex = 6
-        Me.lblProxyPort.Text = "Proxy Server name or address:"
+        Me.lblProxyServer.Location = New System.Drawing.Point(0, 45)
+        Me.lblProxyServer.Name = "lblProxyServer"
+        Me.lblProxyServer.Size = New System.Drawing.Size(223, 16)
+        Me.lblProxyServer.TabIndex = 6
+        Me.lblProxyServer.Text = "Proxy Server name or address:"
         '
         'chkProxy
         '
@@ -360,8 +360,8 @@ Partial Class Status
     Friend WithEvents tabProxy As System.Windows.Forms.TabPage
     Friend WithEvents txtPortNumber As System.Windows.Forms.TextBox
     Friend WithEvents lblPortNumber As System.Windows.Forms.Label
-    Friend WithEvents txtProxyPort As System.Windows.Forms.TextBox
-    Friend WithEvents lblProxyPort As System.Windows.Forms.Label
+    Friend WithEvents txtProxyServer As System.Windows.Forms.TextBox
+    Friend WithEvents lblProxyServer As System.Windows.Forms.Label
     Friend WithEvents chkProxy As System.Windows.Forms.CheckBox
     Friend WithEvents lblProxyUsername As System.Windows.Forms.Label
     Friend WithEvents lblProxyPassword As System.Windows.Forms.Label

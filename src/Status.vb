@@ -37,12 +37,12 @@ Public Class Status
 
         Dim nRet As Integer
         Dim nCount As Integer
-        Dim sException2 As String
+        Dim sException As String
         Dim sText As String
 
         nRet = 0
         nCount = 0
-        sException2 = ""
+        sException = ""
         sText = ""
 
         Dim strHostName As String
@@ -55,7 +55,7 @@ Public Class Status
         Try
             'This calls the function to retrieve the license and number of legacy network licenses
             nRet = oProductActivation.nAuditLicense(nCount)
-        Catch oException3 As Exception
+        Catch oException As Exception
         End Try
 
         sInstallationID = ""
@@ -65,13 +65,13 @@ Public Class Status
             If nRet <> 0 Then
                 'Messages or actions can be taken on the return code nRet.
             End If
-        Catch oException3 As Exception
+        Catch oException As Exception
             'The content of the string contains the exception message.
-            sText = oException3.Message
+            sText = oException.Message
         End Try
 
-        If sException2 <> "" Then
-            Throw New ApplicationException(sException2)
+        If sException <> "" Then
+            Throw New ApplicationException(sException)
         End If
 
         strHostName = Dns.GetHostName()
@@ -101,9 +101,9 @@ Public Class Status
             If nRet <> 0 Then
                 'Messages or actions can be taken on the return code nRet.
             End If
-        Catch oException3 As Exception
+        Catch oException As Exception
             'The content of the string contains the exception message.
-            sText = oException3.Message
+            sText = oException.Message
         End Try
 
 
@@ -113,7 +113,7 @@ Public Class Status
         ' A port above zero is what marks a proxy as configured, and saved credentials are
         ' restored only when a username exists, which matches what btnClose writes.
         If oProductActivation.PortNumber > 0 Then
-            txtProxyPort.Text = oProductActivation.ProxyPort
+            txtProxyServer.Text = oProductActivation.ProxyServer
             txtPortNumber.Text = oProductActivation.PortNumber.ToString
             chkProxy.Checked = True
             If oProductActivation.ProxyUsername <> "" Then
@@ -141,7 +141,7 @@ Public Class Status
 
         tabProxy.Text = My.Settings.Text_Status_ProxySettings
         chkProxy.Text = My.Settings.Text_Status_UseProxy
-        lblProxyPort.Text = My.Settings.Text_Status_ProxyServer
+        lblProxyServer.Text = My.Settings.Text_Status_ProxyServer
         lblPortNumber.Text = My.Settings.Text_Status_ProxyPort
         lblProxyOptionalAuthentication.Text = My.Settings.Text_Status_OptionalAuthentication
         lblProxyUsername.Text = My.Settings.Text_Status_Username
@@ -164,7 +164,7 @@ Public Class Status
 
     Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
 
-        Dim sProxyPort As String
+        Dim sProxyServer As String
         Dim sPortNumber As String
         Dim sProxyUsername As String
         Dim sProxyPassword As String
@@ -172,14 +172,14 @@ Public Class Status
         If chkProxy.Checked = True Then
 
             'Proxy connection required
-            sProxyPort = txtProxyPort.Text.Trim
+            sProxyServer = txtProxyServer.Text.Trim
             sPortNumber = txtPortNumber.Text.Trim
             sProxyUsername = txtProxyUsername.Text.Trim
             sProxyPassword = txtProxyPassword.Text.Trim
 
             ' The server is only checked for being non-empty after trimming; its format is not
             ' validated.
-            If sProxyPort.Length = 0 Then
+            If sProxyServer.Length = 0 Then
                 MessageBox.Show(My.Settings.CA_Proxy_Server_Invalid, _
                 My.Settings.CA_Information)
                 Exit Sub
@@ -223,8 +223,8 @@ Public Class Status
 
             ' The file is written before the in-memory values change, so if SaveProxyFile throws,
             ' the properties keep their old settings.
-            oProductActivation.SaveProxyFile(sProxyPort, nPortNumber, sProxyUsername, sProxyPassword)
-            oProductActivation.ProxyPort = sProxyPort
+            oProductActivation.SaveProxyFile(sProxyServer, nPortNumber, sProxyUsername, sProxyPassword)
+            oProductActivation.ProxyServer = sProxyServer
             oProductActivation.PortNumber = nPortNumber
             oProductActivation.ProxyUsername = sProxyUsername
             oProductActivation.ProxyPassword = sProxyPassword
@@ -234,7 +234,7 @@ Public Class Status
             oProductActivation.DeleteProxyFile()
             ' This resets to the same state the load check treats as no proxy, with the port at 0
             ' and blank credentials.
-            oProductActivation.ProxyPort = ""
+            oProductActivation.ProxyServer = ""
             oProductActivation.PortNumber = 0
             oProductActivation.ProxyUsername = ""
             oProductActivation.ProxyPassword = ""

@@ -10,7 +10,7 @@ Imports System.Text
 ''' </summary>
 Public Class clsProductActivation
 
-    Public ProxyPort As String = ""
+    Public ProxyServer As String = ""
     Public PortNumber As Integer
     Public ProxyUsername As String = ""
     Public ProxyPassword As String = ""

@@ -13,13 +13,12 @@ Module modVar
     Public oCA As New RenleRex.ControlActivation
 
     ''' <summary>
-    ''' ProxyPort is passed as the proxy host and PortNumber as its port. An empty ProxyPort clears
-    ''' any proxy left by an earlier call.
+    ''' An empty ProxyServer clears any proxy left by an earlier call.
     ''' </summary>
     Public Sub SetupWebProxy(ByRef parmoCA As RenleRex.ControlActivation)
         parmoCA.Url = oProductActivation.WebServiceURL
-        If oProductActivation.ProxyPort <> "" Then
-            Dim oWebp As New System.Net.WebProxy(oProductActivation.ProxyPort, oProductActivation.PortNumber)
+        If oProductActivation.ProxyServer <> "" Then
+            Dim oWebp As New System.Net.WebProxy(oProductActivation.ProxyServer, oProductActivation.PortNumber)
             ' Credentials are attached only when a user name is given, and the password may be
             ' empty.
             If oProductActivation.ProxyUsername <> "" Then

@@ -26,7 +26,7 @@ Public Class StatusAndLinkTests
                                                         status.chkProxy.Checked = True
                                                         status.txtPortNumber.Text = "abc"
                                                         status.btnClose.PerformClick()
-                                                        status.txtProxyPort.Text = "proxy.example"
+                                                        status.txtProxyServer.Text = "proxy.example"
                                                         status.btnClose.PerformClick()
                                                         status.txtPortNumber.Text = "3128"
                                                         status.btnClose.PerformClick()
@@ -54,7 +54,7 @@ Public Class StatusAndLinkTests
         Using wizard As New Wizard
             ShowStatus(wizard, Sub(status)
                                    status.chkProxy.Checked = True
-                                   status.txtProxyPort.Text = "proxy.example"
+                                   status.txtProxyServer.Text = "proxy.example"
                                    status.txtPortNumber.Text = "8080"
                                    status.chkSaveAuthentication.Checked = True
                                    status.txtProxyUsername.Text = "user"
